@@ -19,15 +19,15 @@ Public Module GlobalVariables
         End Set
     End Property
     ''' <summary>
-    ''' newValue is the storage field, overwritten in place; True only when replaced.
+    ''' storage is the backing field, overwritten in place; True only when replaced.
     ''' </summary>
     Friend Function SetIfChanged(Of T)(
         ByVal value As T,
-        ByRef newValue As T) As Boolean
+        ByRef storage As T) As Boolean
         ' Shared Object.Equals treats two Nothing values as equal and compares strings by exact,
         ' case-sensitive value, so re-assigning the same name raises nothing.
-        If Not Object.Equals(value, newValue) Then
-            newValue = value
+        If Not Object.Equals(value, storage) Then
+            storage = value
             Return True
         Else
             Return False
